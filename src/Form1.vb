@@ -14,10 +14,13 @@ Public Class Form1
     End Sub
 
     Private Sub SizeObjects()
-        Dim fnt As New Font("Sans Serif", GlobalVars.FontSize, FontStyle.Regular)
-        lblNum.Font = fnt
-        lblCaps.Font = fnt
-        lblScroll.Font = fnt
+        ' A new font is made only when the size has changed, not on every tick.
+        If lblNum.Font.Size <> GlobalVars.FontSize Then
+            Dim fnt As New Font("Sans Serif", GlobalVars.FontSize, FontStyle.Regular)
+            lblNum.Font = fnt
+            lblCaps.Font = fnt
+            lblScroll.Font = fnt
+        End If
 
         lblNum.Width = GlobalVars.ItemWidth
         lblNum.Height = GlobalVars.ItemHeight
@@ -27,9 +30,9 @@ Public Class Form1
         lblScroll.Height = GlobalVars.ItemHeight
 
         Me.Height = GlobalVars.ItemHeight
-        ' With the defaults this gives 40 * 3 + 10 = 130 px, the same span as the labels laid out
+        ' With the defaults this gives 40 * 3 + 5 * 2 = 130 px, the same span as the labels laid out
         ' as 40 + 5 + 40 + 5 + 40.
-        Me.Width = (GlobalVars.ItemWidth * 3) + 10
+        Me.Width = (GlobalVars.ItemWidth * 3) + (GlobalVars.ItemGap * 2)
     End Sub
     Private Sub PlaceObjects()
         lblNum.Left = 0
@@ -131,7 +134,7 @@ Public Class Form1
         ' file gets no fallback, and its field keeps its current value.
         If IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Keyboard Lights\Settings.xml") Then
             IO.Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Keyboard Lights")
-            Dim reader As System.Xml.XmlReader = New System.Xml.XmlTextReader(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Keyboard Lights\Settings.xml")
+            Using reader As System.Xml.XmlReader = New System.Xml.XmlTextReader(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Keyboard Lights\Settings.xml")
             While (reader.Read())
                 Select Case reader.NodeType
                     Case Xml.XmlNodeType.Element
@@ -170,6 +173,7 @@ Public Class Form1
                 End Select
             End While
             reader.Close()
+            End Using
         Else
             GlobalVars.FontSize = 8
             GlobalVars.ItemHeight = 15
@@ -202,7 +206,8 @@ Public Class Form1
     End Sub
 
     Private Sub trayClock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles trayClock.Click
-        If ClockShowing = False Then
+        ' A clock closed by hand counts as not showing, so one click brings it back.
+        If ClockShowing = False OrElse ClockForm.IsDisposed Then
             ' The clock window is recreated if it was never made or has been closed and disposed.
             If ClockForm Is Nothing OrElse ClockForm.IsDisposed Then
                 ClockForm = New clock

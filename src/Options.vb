@@ -94,12 +94,12 @@ Public Class Options
         TempColourOn = GlobalVars.OnColour
         TempColourOff = GlobalVars.OffColour
 
-        PictureBox2.BackColor = Color.AliceBlue
-        PictureBox3.BackColor = Color.LightSlateGray
-        PictureBox4.BackColor = Color.LightSlateGray
-        PictureBox5.BackColor = Color.LightSlateGray
-        PictureBox6.BackColor = Color.LightSlateGray
-        PictureBox7.BackColor = Color.LightSlateGray
+        PictureBox2.BackColor = If(GlobalVars.Position = "Bottom Right", Color.AliceBlue, Color.LightSlateGray)
+        PictureBox3.BackColor = If(GlobalVars.Position = "Top Right", Color.AliceBlue, Color.LightSlateGray)
+        PictureBox4.BackColor = If(GlobalVars.Position = "Top Left", Color.AliceBlue, Color.LightSlateGray)
+        PictureBox5.BackColor = If(GlobalVars.Position = "Bottom Left", Color.AliceBlue, Color.LightSlateGray)
+        PictureBox6.BackColor = If(GlobalVars.Position = "Bottom Center", Color.AliceBlue, Color.LightSlateGray)
+        PictureBox7.BackColor = If(GlobalVars.Position = "Top Center", Color.AliceBlue, Color.LightSlateGray)
 
         ' TrackBar.Value throws if the saved value falls outside the bar's range: font 6 to 40,
         ' height 15 to 100, width 15 to 300.
@@ -117,12 +117,12 @@ Public Class Options
     Private Sub PlaceObjects()
         Form1.lblNum.Left = 0
         Form1.lblNum.Top = 0
-        Form1.lblCaps.Left = GlobalVars.ItemWidth + 5
+        Form1.lblCaps.Left = GlobalVars.ItemWidth + GlobalVars.ItemGap
         Form1.lblCaps.Top = 0
 
-        ' Each label starts one item width plus 5 pixels after the previous one, so a width of 40
-        ' puts Caps at 45 and Scroll at 90.
-        Form1.lblScroll.Left = GlobalVars.ItemWidth + 5 + GlobalVars.ItemWidth + 5
+        ' Each label starts one item width plus the gap after the previous one, so a width of 40
+        ' and a gap of 5 put Caps at 45 and Scroll at 90.
+        Form1.lblScroll.Left = GlobalVars.ItemWidth + GlobalVars.ItemGap + GlobalVars.ItemWidth + GlobalVars.ItemGap
         Form1.lblScroll.Top = 0
 
 
@@ -180,7 +180,9 @@ Public Class Options
 
         TempColourOn = GlobalVars.OnColour
         TempColourOff = GlobalVars.OffColour
-
+        dipOnColour.BackColor = TempColourOn
+        dispOffColour.BackColor = TempColourOff
+        PictureBox2_Click(sender, e)
 
     End Sub
     ''' <summary>
@@ -247,10 +249,10 @@ Public Class Options
         GlobalVars.ItemWidth = barWidth.Value
 
         ' Form1 is resized before PlaceObjects runs, because the corner positions are computed
-        ' from Form1.Width and Form1.Height. With an item width of 40 the form is 40*3+10 = 130
-        ' wide.
+        ' from Form1.Width and Form1.Height. With an item width of 40 and a gap of 5 the form is
+        ' 40*3+5*2 = 130 wide.
         Form1.Height = GlobalVars.ItemHeight
-        Form1.Width = (GlobalVars.ItemWidth * 3) + 10
+        Form1.Width = (GlobalVars.ItemWidth * 3) + (GlobalVars.ItemGap * 2)
 
 
 

@@ -15,12 +15,12 @@ Public Class Form1Tests
     Public Sub StartAppliesTheSettingsFileItFinds()
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(SettingsFile))
         IO.File.WriteAllText(SettingsFile, "<Data>" & vbLf & "<Dimentions>" & vbLf & "<Height>20</Height>" & vbLf & "<Width>50</Width>" & vbLf &
-            "<TextSize>10</TextSize>" & vbLf & "<StartPosition>Top Center</StartPosition>" & vbLf & "<GapSize>5</GapSize>" & vbLf &
+            "<TextSize>10</TextSize>" & vbLf & "<StartPosition>Top Center</StartPosition>" & vbLf & "<GapSize>10</GapSize>" & vbLf &
             "<OnColour>-65536</OnColour>" & vbLf & "<OffColour>-16776961</OffColour>" & vbLf & "<Transpanancy>0.5</Transpanancy>" & vbLf &
             "</Dimentions>" & vbLf & "</Data>")
         Dim f As Form1 = StartLights()
-        Assert.Equal(New Rectangle(CInt((Screen.PrimaryScreen.WorkingArea.Width - 160) / 2), 0, 160, 20), f.Bounds)
-        Assert.Equal(New Size(50, 20), f.lblCaps.Size)
+        Assert.Equal(New Rectangle(CInt((Screen.PrimaryScreen.WorkingArea.Width - 170) / 2), 0, 170, 20), f.Bounds)
+        Assert.Equal(New Rectangle(120, 0, 50, 20), f.lblScroll.Bounds)
         Assert.Equal(10, f.lblCaps.Font.Size)
         Assert.Equal(Color.Blue.ToArgb, f.lblScroll.BackColor.ToArgb)
         Assert.Equal(-65536, GlobalVars.OnColour.ToArgb)
@@ -62,11 +62,10 @@ Public Class Form1Tests
         Assert.True(shown.Visible)
         shown.Close()
         Click(f.trayClock)
-        Assert.Equal("Show Clock", f.trayClock.Text)
-        Click(f.trayClock)
         Dim remade As clock = Application.OpenForms.OfType(Of clock)().Single()
         Assert.NotSame(shown, remade)
         Assert.True(remade.Visible)
+        Assert.Equal("Hide Clock", f.trayClock.Text)
     End Sub
 
     <Fact>
