@@ -121,12 +121,10 @@ Public Class Form1
     End Sub
     Private Sub TraySettings_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TraySettings.Click
         Dim opt As New Options
-        opt = New Options
         opt.Show()
     End Sub
     Private Sub TrayDebug_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrayDebug.Click
         Dim debug As New DebugWindow
-        debug = New DebugWindow
         debug.Show()
     End Sub
     Private Sub LoadSettings()

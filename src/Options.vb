@@ -107,9 +107,6 @@ Public Class Options
         barHeight.Value = GlobalVars.ItemHeight
         barWidth.Value = GlobalVars.ItemWidth
 
-        TempColourOn = GlobalVars.OnColour
-        TempColourOff = GlobalVars.OffColour
-
         ' Transp is a fraction and the bar is a percentage, so 0.85 shows as 85. A stored value
         ' above 1.0 or below 0 would throw here.
         barTran.Value = CInt(GlobalVars.Transp * 100)
@@ -222,8 +219,6 @@ Public Class Options
             Dim MyShell As Object
             Dim MyShortcut As Object
             Dim StartupPath As Object
-
-            MyShell = CreateObject("WScript.Shell")
 
             MyShell = CreateObject("WScript.Shell")
             StartupPath = Environment.GetFolderPath(Environment.SpecialFolder.Startup)
