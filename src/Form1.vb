@@ -139,34 +139,34 @@ Public Class Form1
                         If reader.Name = "Height" Then
                             ' The text is converted implicitly, so a non-numeric value throws and
                             ' ends the load.
-                            GlobalVars.ItemHeight = reader.ReadInnerXml.ToString
+                            GlobalVars.ItemHeight = reader.ReadInnerXml
                         End If
                         If reader.Name = "Width" Then
-                            GlobalVars.ItemWidth = reader.ReadInnerXml.ToString
+                            GlobalVars.ItemWidth = reader.ReadInnerXml
                         End If
                         If reader.Name = "TextSize" Then
-                            GlobalVars.FontSize = reader.ReadInnerXml.ToString
+                            GlobalVars.FontSize = reader.ReadInnerXml
                         End If
                         If reader.Name = "StartPosition" Then
-                            GlobalVars.Position = reader.ReadInnerXml.ToString
+                            GlobalVars.Position = reader.ReadInnerXml
                         End If
                         If reader.Name = "GapSize" Then
-                            GlobalVars.ItemGap = reader.ReadInnerXml.ToString
+                            GlobalVars.ItemGap = reader.ReadInnerXml
                         End If
                         If reader.Name = "OnColour" Then
                             ' Colours are stored as one signed ARGB integer, in the same form as
                             ' the defaults below.
-                            GlobalVars.OnColour = Color.FromArgb(CInt(reader.ReadInnerXml.ToString))
+                            GlobalVars.OnColour = Color.FromArgb(CInt(reader.ReadInnerXml))
                         End If
                         If reader.Name = "OffColour" Then
-                            GlobalVars.OffColour = Color.FromArgb(CInt(reader.ReadInnerXml.ToString))
+                            GlobalVars.OffColour = Color.FromArgb(CInt(reader.ReadInnerXml))
                         End If
                         ' The element name must match the settings file exactly as it is spelled
                         ' here.
                         If reader.Name = "Transpanancy" Then
                             ' This becomes the form Opacity, which runs from 0 (fully transparent)
                             ' to 1 (opaque).
-                            GlobalVars.Transp = reader.ReadInnerXml.ToString
+                            GlobalVars.Transp = reader.ReadInnerXml
                         End If
                 End Select
             End While
