@@ -43,7 +43,7 @@ Partial Class Options
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.TabPage3 = New System.Windows.Forms.TabPage()
         Me.SplitContainer2 = New System.Windows.Forms.SplitContainer()
-        Me.dipOnColour = New System.Windows.Forms.PictureBox()
+        Me.dispOnColour = New System.Windows.Forms.PictureBox()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.dispOffColour = New System.Windows.Forms.PictureBox()
         Me.Label7 = New System.Windows.Forms.Label()
@@ -70,7 +70,7 @@ Partial Class Options
         Me.SplitContainer2.Panel1.SuspendLayout()
         Me.SplitContainer2.Panel2.SuspendLayout()
         Me.SplitContainer2.SuspendLayout()
-        CType(Me.dipOnColour, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dispOnColour, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dispOffColour, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.barTran, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -298,7 +298,7 @@ Partial Class Options
         '
         'SplitContainer2.Panel1
         '
-        Me.SplitContainer2.Panel1.Controls.Add(Me.dipOnColour)
+        Me.SplitContainer2.Panel1.Controls.Add(Me.dispOnColour)
         Me.SplitContainer2.Panel1.Controls.Add(Me.Label6)
         '
         'SplitContainer2.Panel2
@@ -310,14 +310,14 @@ Partial Class Options
         Me.SplitContainer2.SplitterWidth = 2
         Me.SplitContainer2.TabIndex = 8
         '
-        'dipOnColour
+        'dispOnColour
         '
-        Me.dipOnColour.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.dipOnColour.Location = New System.Drawing.Point(0, 13)
-        Me.dipOnColour.Name = "dipOnColour"
-        Me.dipOnColour.Size = New System.Drawing.Size(92, 37)
-        Me.dipOnColour.TabIndex = 1
-        Me.dipOnColour.TabStop = False
+        Me.dispOnColour.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.dispOnColour.Location = New System.Drawing.Point(0, 13)
+        Me.dispOnColour.Name = "dispOnColour"
+        Me.dispOnColour.Size = New System.Drawing.Size(92, 37)
+        Me.dispOnColour.TabIndex = 1
+        Me.dispOnColour.TabStop = False
         '
         'Label6
         '
@@ -426,7 +426,7 @@ Partial Class Options
         Me.SplitContainer2.Panel2.PerformLayout()
         CType(Me.SplitContainer2, System.ComponentModel.ISupportInitialize).EndInit()
         Me.SplitContainer2.ResumeLayout(False)
-        CType(Me.dipOnColour, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dispOnColour, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dispOffColour, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.barTran, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
@@ -455,7 +455,7 @@ Partial Class Options
     Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents SplitContainer2 As System.Windows.Forms.SplitContainer
-    Friend WithEvents dipOnColour As System.Windows.Forms.PictureBox
+    Friend WithEvents dispOnColour As System.Windows.Forms.PictureBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents dispOffColour As System.Windows.Forms.PictureBox
     Friend WithEvents Label7 As System.Windows.Forms.Label

@@ -88,7 +88,7 @@ Public Class Options
         ComboBox1.Text = Screen.PrimaryScreen.DeviceName
 
 
-        dipOnColour.BackColor = GlobalVars.OnColour
+        dispOnColour.BackColor = GlobalVars.OnColour
         dispOffColour.BackColor = GlobalVars.OffColour
 
         TempColourOn = GlobalVars.OnColour
@@ -177,7 +177,7 @@ Public Class Options
 
         TempColourOn = GlobalVars.OnColour
         TempColourOff = GlobalVars.OffColour
-        dipOnColour.BackColor = TempColourOn
+        dispOnColour.BackColor = TempColourOn
         dispOffColour.BackColor = TempColourOff
         PictureBox2_Click(sender, e)
 
@@ -188,13 +188,13 @@ Public Class Options
     ''' </summary>
     Dim TempColourOn As Color
     Dim TempColourOff As Color
-    Private Sub dipOnColour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dipOnColour.Click
+    Private Sub dispOnColour_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dispOnColour.Click
         Dim d As New ColorDialog
         ' The dialog opens on the applied colour, not on a pick that is still pending.
         d.Color = GlobalVars.OnColour
         If d.ShowDialog = Windows.Forms.DialogResult.OK Then
             TempColourOn = d.Color
-            dipOnColour.BackColor = d.Color
+            dispOnColour.BackColor = d.Color
         End If
 
     End Sub
